@@ -53,9 +53,9 @@ Module Comunications
     End Structure
 
 #Region "Socket and network paramentes properties"
-    Public Const BrodcastAddress As String = "255.255.255.255"
+    Public BrodcastAddress As String = My.Settings.BrodcastAddress
     Private Const TXPort As Integer = 65535
-    Public IPPort As Integer = 65535
+    Public IPPort As Integer = My.Settings.IPPort
     Public StrIndirizzoIP As String
     Public StrMACAddress As String
     Public DS As DevStru
@@ -402,6 +402,7 @@ Errore:
         Else
             GroupEp.Address = System.Net.IPAddress.Parse(IpAd)
         End If
+        GroupEp.Port = IPPort
 
         BytesSent = Listener.Send(TxBuff, DataLen, GroupEp)
         Return BytesSent

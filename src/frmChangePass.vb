@@ -7,6 +7,8 @@ Public Class frmChangePass
             MsgBox("The new password and the confirm password do not match", MsgBoxStyle.Critical)
             Exit Sub
         End If
+        SelectedPass = txtOldPass.Text
+        DS.Password = txtOldPass.Text
         Dim ris As Byte
         ' The login sends DS.Password, with length zero when SelectedPass is empty.
         If Not SelectedPass = "" Then

@@ -15,6 +15,24 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("255.255.255.255")>  _
+        Public ReadOnly Property BrodcastAddress() As String
+            Get
+                Return CType(Me("BrodcastAddress"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("65535")>  _
+        Public ReadOnly Property IPPort() As Integer
+            Get
+                Return CType(Me("IPPort"),Integer)
+            End Get
+        End Property
     End Class
 End Namespace
 
