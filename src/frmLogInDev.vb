@@ -1,10 +1,5 @@
 Public Class frmLogInDev
 
-    Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancel.Click
-        Me.DialogResult = Windows.Forms.DialogResult.Cancel
-        Me.Close()
-    End Sub
-
     ''' <summary>
     ''' The typed password goes to SelectedPass and DS.Password, which the callers log in with.
     ''' </summary>

@@ -23,21 +23,12 @@ Public Class DeviceTests
     Public Sub DeviceSettings_RefusesAWrongPasswordAndOpensWithTheRightOne()
         SelectDevice(Locked)
         Dim click As IAsyncResult = Begin(AddressOf MF.cmdSetup.PerformClick)
-        Dim prompt As frmLogInDev = Dialog(Of frmLogInDev)()
-        OnUi(Sub()
-                 prompt.txtPass.Text = "wrong"
-                 prompt.btnOk.PerformClick()
-             End Sub)
+        AnswerPrompt("wrong")
         Assert.StartsWith("Impossible to login", CloseMessage())
         MF.EndInvoke(click)
 
         click = Begin(AddressOf MF.cmdSetup.PerformClick)
-        prompt = Dialog(Of frmLogInDev)()
-        Assert.Equal("", prompt.txtPass.Text)
-        OnUi(Sub()
-                 prompt.txtPass.Text = "pass2"
-                 prompt.btnOk.PerformClick()
-             End Sub)
+        AnswerPrompt("pass2")
         Dim settings As frmSetup = Dialog(Of frmSetup)()
         Assert.Equal("DEV2", settings.txtDevName.Text)
         OnUi(AddressOf settings.Close_Renamed.PerformClick)
@@ -78,11 +69,7 @@ Public Class DeviceTests
     Public Sub ChangeIP_ChecksTheAddressThenMovesTheDevice()
         SelectDevice(Locked)
         Dim click As IAsyncResult = Begin(AddressOf MF.cmdChangIP.PerformClick)
-        Dim prompt As frmLogInDev = Dialog(Of frmLogInDev)()
-        OnUi(Sub()
-                 prompt.txtPass.Text = "pass2"
-                 prompt.btnOk.PerformClick()
-             End Sub)
+        AnswerPrompt("pass2")
         Dim change As frmChangeIP = Dialog(Of frmChangeIP)()
         Begin(AddressOf change.btnOk.PerformClick)
         Assert.Equal("Insert a new IP Number", CloseMessage())
@@ -124,5 +111,15 @@ Public Class DeviceTests
         MF.EndInvoke(click)
         Return message
     End Function
+
+    ''' <summary>Waits for the password prompt, which opens empty, types the password and clicks Ok.</summary>
+    Private Sub AnswerPrompt(ByVal password As String)
+        Dim prompt As frmLogInDev = Dialog(Of frmLogInDev)()
+        Assert.Equal("", prompt.txtPass.Text)
+        OnUi(Sub()
+                 prompt.txtPass.Text = password
+                 prompt.btnOk.PerformClick()
+             End Sub)
+    End Sub
 
 End Class
