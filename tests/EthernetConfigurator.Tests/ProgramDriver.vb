@@ -1,6 +1,5 @@
 Imports System.Configuration
 Imports System.IO
-Imports System.Net
 Imports System.Reflection
 Imports System.Runtime.CompilerServices
 Imports System.Threading
