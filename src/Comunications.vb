@@ -388,6 +388,7 @@ Errore:
 
         If Listener Is Nothing Then
             GroupEp = New System.Net.IPEndPoint(gi, IPPort)
+            On Error Resume Next
             Listener = New System.Net.Sockets.UdpClient(IPPort)
             Listener.EnableBroadcast = True
         End If

@@ -14,6 +14,24 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub OpenSocket_LeavesListenerNothingWhenThePortIsHeld()
+        Dim programSocket As Sockets.UdpClient = Listener
+        Dim programGroup As IPEndPoint = GroupEp
+        Using holder As New Sockets.Socket(Sockets.AddressFamily.InterNetwork, Sockets.SocketType.Dgram, Sockets.ProtocolType.Udp)
+            holder.SetSocketOption(Sockets.SocketOptionLevel.Socket, Sockets.SocketOptionName.ReuseAddress, False)
+            holder.Bind(New IPEndPoint(IPAddress.Any, 0))
+            Listener = Nothing
+            Try
+                OpenSocket(CType(holder.LocalEndPoint, IPEndPoint).Port)
+                Assert.Null(Listener)
+            Finally
+                Listener = programSocket
+                GroupEp = programGroup
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Info_ShowsTitleAndVersionAndCloses()
         Dim click As IAsyncResult = Begin(AddressOf MF.btnInfo.PerformClick)
 
