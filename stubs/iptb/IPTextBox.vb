@@ -13,15 +13,8 @@ Public Class IPTextBox
     Public ReadOnly Property IsValid() As Boolean
         Get
             Dim parts() As String = Text.Split("."c)
-            If parts.Length <> 4 Then Return False
-            For Each part As String In parts
-                If part.Length = 0 OrElse part.Length > 3 Then Return False
-                For Each c As Char In part
-                    If Not Char.IsDigit(c) Then Return False
-                Next
-                If Integer.Parse(part) > 255 Then Return False
-            Next
-            Return True
+            Dim number As Byte
+            Return parts.Length = 4 AndAlso Array.TrueForAll(parts, Function(part) part.Length <= 3 AndAlso Byte.TryParse(part, Globalization.NumberStyles.None, Nothing, number))
         End Get
     End Property
 
