@@ -156,9 +156,10 @@ Module Comunications
                 newRow.Item(3) = DevFound.Proprietario
                 newRow.Item(4) = DevFound.NomeDisp
                 MF.objDSet1.tblEth.Rows.Add(newRow)
+                numDev += 1
             Else
                 numfail += 1
-                If numfail >= 5 Then Return False    'non esce più nessuno
+                If numfail >= 5 Then Return numDev > 0    'non esce più nessuno
             End If
         Loop
     End Function
@@ -197,7 +198,8 @@ Parametri:
         str = ParamStr(num)
         Param = ascii.GetBytes(str)
 
-        SetParameters(SelectedIP, Param, str.Length)
+        rc = (SetParameters(SelectedIP, Param, str.Length) = ReplyCode_OK)
+        Return rc
 
     End Function
 
@@ -372,6 +374,7 @@ Errore:
     Public Sub CloseSocket()
         On Error Resume Next
         Listener.Close()
+        Listener = Nothing
     End Sub
 
     Public Sub ResetSocket(ByVal IPPort As Integer)
@@ -419,7 +422,7 @@ Errore:
         Dim RxBuff(512) As Byte
 
 
-        System.Threading.Thread.Sleep(100)
+        System.Threading.Thread.Sleep(Timeout)
 
         Array.Clear(RxBuff, 0, RxBuff.Length)
 
@@ -598,6 +601,7 @@ Errore:
             j += 1
             i += 1
         Loop
+        Port = CInt("&H" & Port)
         i += 1
 
         'read and check Indirizzo IP Reset

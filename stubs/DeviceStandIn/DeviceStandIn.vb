@@ -118,7 +118,7 @@ Module DeviceStandIn
     Private Sub AnswerBroadcast(ByVal cmd As String, ByVal sender As EndPoint)
         If cmd = "X" Then
             For Each dev As Device In Devices
-                Send(dev, "A" & dev.MAC & "/" & dev.Values("PN") & "/" & dev.Address.ToString() & "/" &
+                Send(dev, "A" & dev.MAC & "/" & Hex(CInt(dev.Values("PN"))) & "/" & dev.Address.ToString() & "/" &
                      dev.Values("NM") & "/" & dev.Values("ON") & "/" & dev.Values("DN"), sender, cmd)
             Next
         ElseIf cmd.StartsWith("A") Then

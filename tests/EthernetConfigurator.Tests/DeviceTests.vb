@@ -8,6 +8,11 @@ Public Class DeviceTests
         Dim found = Rows().Select(Function(r) String.Join("|", r.ItemArray)).OrderBy(Function(s) s).ToList()
         Assert.Equal({"000.080.194.000.000.001|127.0.0.2|1001|INPUT|DEV1",
                       "000.080.194.000.000.002|127.0.0.3|1002|OUTPUT|DEV2"}, found)
+
+        ' After a reset of the socket a search still finds them, and says so.
+        OnUi(Sub() ResetSocket(IPPort))
+        Assert.True(CBool(MF.Invoke(Function() CercaDisp())))
+        Assert.Equal(2, Rows().Count)
     End Sub
 
     <Fact>
@@ -61,6 +66,8 @@ Public Class DeviceTests
         click = Begin(AddressOf MF.cmdSetup.PerformClick)
         settings = Dialog(Of frmSetup)()
         Assert.Equal({"DOORWAY", "192.168.0.251", "255.255.0.0"}, {settings.txtDevName.Text, settings.txtGatewayadd.Text, settings.txtNetMask.Text})
+        ' A parameter sent again on its own reports that the device took it.
+        Assert.True(CBool(MF.Invoke(Function() FNSendParameters(1))))
         OnUi(AddressOf settings.Close_Renamed.PerformClick)
         MF.EndInvoke(click)
     End Sub
