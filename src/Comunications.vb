@@ -458,7 +458,7 @@ Errore:
                     DLen = 0
                 End If
 
-                RxBuff(0) = Asc("U")
+                RxBuff(0) = Unknown_Error
                 IpAd = GroupEp.Address.ToString
                 Return RxBuff
             End If

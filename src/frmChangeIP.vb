@@ -20,8 +20,8 @@ Public Class frmChangeIP
             NewIndirizzoIP = txtAddress.Text
             ' Each string goes with its own length.
             Dim res As Byte = SetIndirizzoIP(NewIndirizzoIP, SelectedMAC, SelectedPass, NewIndirizzoIP.Length, SelectedMAC.Length, SelectedPass.Length)
-            ' Only &H41 counts as an answer; any other byte is reported as no reply.
-            If res <> &H41 Then
+            ' Only ReplyCode_OK counts as an answer; any other byte is reported as no reply.
+            If res <> ReplyCode_OK Then
                 MsgBox("No Answer from the device!", MsgBoxStyle.Critical)
             Else
                 MsgBox("Command Sent", MsgBoxStyle.Information)

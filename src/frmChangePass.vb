@@ -16,7 +16,7 @@ Public Class frmChangePass
         Else
             ris = LogIn(SelectedIP, DS.Password, 0)
         End If
-        If Not ris = &H41 Then
+        If Not ris = ReplyCode_OK Then
             MsgBox("Impossible to login, check the old password and retry!", MsgBoxStyle.Critical)
             Exit Sub
         End If
@@ -29,7 +29,7 @@ Public Class frmChangePass
             ris = SetPassword(SelectedIP, DS.Password, 0)
         End If
 
-        If Not ris = &H41 Then
+        If Not ris = ReplyCode_OK Then
             MsgBox("Impossible to set the new password", MsgBoxStyle.Critical)
         Else
             MsgBox("New Password Set", MsgBoxStyle.Information)

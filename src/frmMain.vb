@@ -62,9 +62,9 @@ Public Class frmMain
 
         'Login sul dispositivo selezionato
         res = LogIn(SelectedIP, DS.Password, 0)
-        ' Only a result of 65 counts as a successful login. Any other value falls through to the
+        ' Only ReplyCode_OK counts as a successful login. Any other value falls through to the
         ' manual password dialog.
-        If res = 65 Then
+        If res = ReplyCode_OK Then
             'effettua il login correttamente -> mostra la pagina con i settaggi del dispositivo
             ParamSent = False
             FSetup.ShowDialog(Me)
@@ -82,7 +82,7 @@ Public Class frmMain
                 Else
                     res = LogIn(SelectedIP, DS.Password, 0)
                 End If
-                If res <> 65 Then
+                If res <> ReplyCode_OK Then
                     'errore impossibile effettuare il login
                     MsgBox("Impossible to login, check the password and retry!", MsgBoxStyle.Critical)
                     Exit Sub
@@ -181,7 +181,7 @@ Public Class frmMain
         'Chiamata solo per verificare la presenza del dispositivo
         'Passo: effettua il login
         res = LogIn(SelectedIP, DS.Password, 0)
-        If res <> 65 Then
+        If res <> ReplyCode_OK Then
             frmLogInDev.ShowDialog(Me)
             'Richiede la presenza del dispositivo
             'Passo: effettua il login e lo visualizza
@@ -193,7 +193,7 @@ Public Class frmMain
                     res = LogIn(SelectedIP, DS.Password, 0)
                 End If
 
-                If res <> 65 Then
+                If res <> ReplyCode_OK Then
                     'errore impossibile effettuare il login
                     MsgBox("Impossible to login, check the password and retry!", MsgBoxStyle.Critical)
                     Exit Sub
