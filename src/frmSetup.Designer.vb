@@ -31,7 +31,7 @@
         Me.rbClient = New System.Windows.Forms.RadioButton
         Me.rbUDP = New System.Windows.Forms.RadioButton
         Me.rbTCP = New System.Windows.Forms.RadioButton
-        Me.Close_Renamed = New System.Windows.Forms.Button
+        Me.cmdClose = New System.Windows.Forms.Button
         Me.cmdSend = New System.Windows.Forms.Button
         Me.txtOwnerName = New System.Windows.Forms.TextBox
         Me.txtDevName = New System.Windows.Forms.TextBox
@@ -67,7 +67,7 @@
         Me.fParam.Controls.Add(Me.rbClient)
         Me.fParam.Controls.Add(Me.rbUDP)
         Me.fParam.Controls.Add(Me.rbTCP)
-        Me.fParam.Controls.Add(Me.Close_Renamed)
+        Me.fParam.Controls.Add(Me.cmdClose)
         Me.fParam.Controls.Add(Me.cmdSend)
         Me.fParam.Controls.Add(Me.txtOwnerName)
         Me.fParam.Controls.Add(Me.txtDevName)
@@ -187,19 +187,19 @@
         Me.rbTCP.Text = "TCP"
         Me.rbTCP.UseVisualStyleBackColor = False
         '
-        'Close_Renamed
+        'cmdClose
         '
-        Me.Close_Renamed.BackColor = System.Drawing.SystemColors.Control
-        Me.Close_Renamed.Cursor = System.Windows.Forms.Cursors.Default
-        Me.Close_Renamed.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.Close_Renamed.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.Close_Renamed.Location = New System.Drawing.Point(345, 306)
-        Me.Close_Renamed.Name = "Close_Renamed"
-        Me.Close_Renamed.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Close_Renamed.Size = New System.Drawing.Size(89, 29)
-        Me.Close_Renamed.TabIndex = 7
-        Me.Close_Renamed.Text = "Close"
-        Me.Close_Renamed.UseVisualStyleBackColor = False
+        Me.cmdClose.BackColor = System.Drawing.SystemColors.Control
+        Me.cmdClose.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cmdClose.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.cmdClose.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.cmdClose.Location = New System.Drawing.Point(345, 306)
+        Me.cmdClose.Name = "cmdClose"
+        Me.cmdClose.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cmdClose.Size = New System.Drawing.Size(89, 29)
+        Me.cmdClose.TabIndex = 7
+        Me.cmdClose.Text = "Close"
+        Me.cmdClose.UseVisualStyleBackColor = False
         '
         'cmdSend
         '
@@ -440,7 +440,7 @@
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.SystemColors.Control
         Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.CancelButton = Me.Close_Renamed
+        Me.CancelButton = Me.cmdClose
         Me.ClientSize = New System.Drawing.Size(461, 435)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.fParam)
@@ -457,7 +457,7 @@
 
     End Sub
     Public WithEvents fParam As System.Windows.Forms.GroupBox
-	Public WithEvents Close_Renamed As System.Windows.Forms.Button
+	Public WithEvents cmdClose As System.Windows.Forms.Button
     Public WithEvents cmdSend As System.Windows.Forms.Button
     Public WithEvents txtDevName As System.Windows.Forms.TextBox
     Public WithEvents txtNetMask As System.Windows.Forms.TextBox

@@ -2,7 +2,7 @@ Imports System.Text
 
 Partial Public Class frmSetup
     Inherits System.Windows.Forms.Form
-    Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Close_Renamed.Click
+    Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
 		Me.Close()
 	End Sub
 	

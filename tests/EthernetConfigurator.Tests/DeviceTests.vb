@@ -36,7 +36,7 @@ Public Class DeviceTests
         AnswerPrompt("pass2")
         Dim settings As frmSetup = Dialog(Of frmSetup)()
         Assert.Equal("DEV2", settings.txtDevName.Text)
-        OnUi(AddressOf settings.Close_Renamed.PerformClick)
+        OnUi(AddressOf settings.cmdClose.PerformClick)
         MF.EndInvoke(click)
         Assert.Equal("pass2", SelectedPass)
     End Sub
@@ -68,7 +68,7 @@ Public Class DeviceTests
         Assert.Equal({"DOORWAY", "192.168.0.251", "255.255.0.0"}, {settings.txtDevName.Text, settings.txtGatewayadd.Text, settings.txtNetMask.Text})
         ' A parameter sent again on its own reports that the device took it.
         Assert.True(CBool(MF.Invoke(Function() FNSendParameters(1))))
-        OnUi(AddressOf settings.Close_Renamed.PerformClick)
+        OnUi(AddressOf settings.cmdClose.PerformClick)
         MF.EndInvoke(click)
     End Sub
 
