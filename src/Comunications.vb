@@ -142,7 +142,6 @@ Module Comunications
             DevFound.NomeDisp = ""
             DevFound.Port = 0
             DevFound.Proprietario = ""
-            DevFound.NomeDisp = ""
             rc = ReceiveSearch(DevFound.IndirizzoIP, DevFound.MACAddress, DevFound.Port, DevFound.Proprietario, DevFound.NomeDisp)
 
             If rc = ReplyCode_OK Then
@@ -173,8 +172,6 @@ Module Comunications
 
     Public Function GetParameters() As Boolean
         On Error GoTo Parametri
-        Dim rc As Byte
-        Dim i As Integer
         ParamCount = 0
 
         GParamStr(0) = "GON"
@@ -193,20 +190,17 @@ Parametri:
 
     Public Function FNSendParameters(ByVal num As Integer) As Boolean
         Dim str As String
-        Dim rc As Boolean
 
         str = ParamStr(num)
         Param = ascii.GetBytes(str)
 
-        rc = (SetParameters(SelectedIP, Param, str.Length) = ReplyCode_OK)
-        Return rc
+        Return SetParameters(SelectedIP, Param, str.Length) = ReplyCode_OK
 
     End Function
 
     Public Function SetParameters() As Boolean
 
         On Error GoTo Errore
-        Dim RC As Byte
 
         ParamCount = 0
 
@@ -354,7 +348,6 @@ Errore:
 
 
     Public Function InizializzaComunicazione() As Boolean
-        Dim i As Integer
         ReDim Parametri.Owner(10)
         ReDim Parametri.DevName(10)
         ReDim Parametri.Broadcast_add(15)
@@ -415,9 +408,7 @@ Errore:
 
     Public Function ReceivePacket(ByVal Timeout As Integer, ByRef IpAd As String, ByVal VerAsw As Boolean, ByRef DLen As Integer) As Byte()
 
-        Dim Data() As Byte
         Dim PktLen As Integer
-        Dim j As Integer
         Dim DataOut As String = ""
         Dim RxBuff(512) As Byte
 
@@ -426,8 +417,6 @@ Errore:
 
         Array.Clear(RxBuff, 0, RxBuff.Length)
 
-        j = 0
-        Dim BytesRead As Integer = 0
         Dim i As Integer = 0
 
         Do
@@ -436,7 +425,6 @@ Errore:
                 RxBuff = Listener.Receive(GroupEp)
                 If RxBuff.Length = 0 Then Continue Do
                 PktLen = RxBuff.Length
-                BytesRead += PktLen
                 DLen = PktLen
                 DataOut = GroupEp.Address.ToString
                 If VerAsw Then
@@ -445,7 +433,6 @@ Errore:
                     Else
                         For i = 0 To (DLen - 1)
                             RxBuff(i) = CByte(0)
-                            BytesRead = 0
                         Next
                     End If
                 Else    'mi basta che risponda chi voglia
@@ -485,17 +472,14 @@ Errore:
     Public Function SendBuzzCommand(ByRef IpAd As String) As Byte
         Dim dbuff(2) As Byte
         Dim DbuffRx() As Byte = New Byte(512) {}
-        Dim PktLen, rec As Integer
+        Dim PktLen As Integer
         Dim risp As Byte = 0
-        Dim port As Integer
         Dim timeout As Integer = 100
-
-        port = TXPort
 
         dbuff(0) = Asc("B")
         PktLen = 1
 
-        PktLen = SendPacket(dbuff, IpAd, port, PktLen)
+        PktLen = SendPacket(dbuff, IpAd, TXPort, PktLen)
         If PktLen <= 0 Then Return Unknown_Error
 
         DbuffRx = ReceivePacket(timeout, IpAd, True, PktLen)
@@ -510,13 +494,10 @@ Errore:
     Public Function SetIndirizzoIP(ByVal IpAd As String, ByVal MACAddress As String, ByVal Password As String, ByVal IPLen As Integer, ByVal MACLen As Integer, ByVal PassLen As Integer) As Byte
         Dim dbuff(64) As Byte
         Dim DbuffRx() As Byte = New Byte(512) {}
-        Dim PktLen, rec As Integer
+        Dim PktLen As Integer
         Dim risp As Byte = 0
-        Dim port As Integer
         Dim timeout As Integer = 100
         Dim pos, i As Integer
-
-        port = TXPort
 
         'Accedo con le password alla gestione del dispositivo
         dbuff(0) = Asc("A")
@@ -539,7 +520,7 @@ Errore:
         pos = pos + i
         PktLen = pos + 1
 
-        PktLen = SendPacket(dbuff, BrodcastAddress, port, PktLen)
+        PktLen = SendPacket(dbuff, BrodcastAddress, TXPort, PktLen)
         If PktLen <= 0 Then Return Unknown_Error
 
         DbuffRx = ReceivePacket(timeout, IpAd, True, PktLen)
@@ -570,14 +551,10 @@ Errore:
     Public Function ReceiveSearch(ByRef IpAd As String, ByRef MACAddress As String, ByRef Port As String, ByRef Owner As String, ByRef Name As String) As Byte
         Dim DbuffRx() As Byte = New Byte(512) {}
         Dim PktLen As Integer
-        Dim rec As Integer
         Dim timeout As Integer = 100
-        Dim ris As Byte = 0
-        Dim i, j As Integer
+        Dim i As Integer
 
-        '1
         i = 0
-        j = 0
 
         'read and check AknowCode[i]
         DbuffRx = ReceivePacket(timeout, IpAd, False, PktLen)
@@ -585,20 +562,16 @@ Errore:
         If DbuffRx(0) <> ReplyCode_OK Then Return DbuffRx(0)
         i += 1
         'read and check MAC
-        j = 0
         Do Until i < PktLen AndAlso DbuffRx(i) = Asc("/")
             If i >= PktLen Then Return ReplyCode_Error
             MACAddress = MACAddress + Chr(DbuffRx(i))
-            j += 1
             i += 1
         Loop
         i += 1
         'read and check Indirizzo Port hex
-        j = 0
         Do Until i < PktLen AndAlso DbuffRx(i) = Asc("/")
             If i >= PktLen Then Return ReplyCode_Error
             Port = Port + Chr(DbuffRx(i))
-            j += 1
             i += 1
         Loop
         Port = CInt("&H" & Port)
@@ -619,21 +592,17 @@ Errore:
         i += 1
 
         'read and check nome proprietario
-        j = 0
         Do Until i < PktLen AndAlso DbuffRx(i) = Asc("/")
             If i >= PktLen Then Return ReplyCode_OK
             Owner = Owner + Chr(DbuffRx(i))
-            j += 1
             i += 1
         Loop
         i += 1
 
         'read and check nome device
-        j = 0
         Do While (i < PktLen)
             If i >= PktLen Then Return ReplyCode_OK
             Name = Name + Chr(DbuffRx(i))
-            j += 1
             i += 1
         Loop
 
@@ -644,16 +613,12 @@ Errore:
 
 #Region "4 Comandi per impostare un parametro di device"
     Public Function SetParameters(ByRef IpAd As String, ByVal Para() As Byte, ByVal ParamLen As Integer) As Byte
-        Dim dbuff(512) As Byte
         Dim DbuffRx() As Byte = New Byte(512) {}
-        Dim PktLen, rec As Integer
+        Dim PktLen As Integer
         Dim risp As Byte = 0
-        Dim port As Integer
         Dim timeout As Integer = 100
-        Dim i As Integer = 0
-        port = TXPort
 
-        PktLen = SendPacket(Param, IpAd, port, ParamLen)
+        PktLen = SendPacket(Param, IpAd, TXPort, ParamLen)
         If PktLen <= 0 Then Return Unknown_Error
 
         PktLen = 0
@@ -667,16 +632,13 @@ Errore:
 
 #Region "5 Comandi per ricevere un parametro di device"
     Public Function GetParameters(ByRef IpAd As String, ByVal Para() As Byte, ByRef ParamLen As Integer, ByRef RetParam As Byte()) As Byte
-        Dim dbuff(512) As Byte
         Dim DbuffRx() As Byte = New Byte(512) {}
-        Dim PktLen, rec As Integer
+        Dim PktLen As Integer
         Dim risp As Byte = 0
-        Dim port As Integer
         Dim timeout As Integer = 100
         Dim i As Integer = 0
-        port = TXPort
 
-        PktLen = SendPacket(Param, IpAd, port, ParamLen)
+        PktLen = SendPacket(Param, IpAd, TXPort, ParamLen)
         If PktLen <= 0 Then Return Unknown_Error
 
         PktLen = 0
@@ -700,12 +662,10 @@ Errore:
     Public Function SetPassword(ByRef IpAd As String, ByRef Password As String, ByVal PassLen As Integer) As Byte
         Dim dbuff(128) As Byte
         Dim DbuffRx() As Byte = New Byte(512) {}
-        Dim PktLen, rec As Integer
+        Dim PktLen As Integer
         Dim risp As Byte = 0
-        Dim port As Integer
         Dim timeout As Integer = 100
         Dim i As Integer = 0
-        port = TXPort
 
         dbuff(0) = Asc("S")
         dbuff(1) = Asc("P")
@@ -715,7 +675,7 @@ Errore:
             dbuff(i) = Asc(Password.Chars(i - 3))
         Next
 
-        PktLen = SendPacket(dbuff, IpAd, port, PassLen + 3)
+        PktLen = SendPacket(dbuff, IpAd, TXPort, PassLen + 3)
         If PktLen <= 0 Then Return Unknown_Error
 
         PktLen = 0
@@ -731,12 +691,10 @@ Errore:
     Public Function LogIn(ByRef IpAd As String, ByRef Password As String, ByVal PassLen As Integer) As Byte
         Dim dbuff(128) As Byte
         Dim DbuffRx() As Byte = New Byte(512) {}
-        Dim PktLen, rec As Integer
+        Dim PktLen As Integer
         Dim risp As Byte = 0
-        Dim port As Integer
         Dim timeout As Integer = 100
         Dim i As Integer = 0
-        port = TXPort
 
         dbuff(0) = Asc("L")
 
@@ -744,7 +702,7 @@ Errore:
             dbuff(i) = Asc(Password.Chars(i - 1))
         Next
 
-        PktLen = SendPacket(dbuff, IpAd, port, PassLen + 1)
+        PktLen = SendPacket(dbuff, IpAd, TXPort, PassLen + 1)
         If PktLen <= 0 Then Return Unknown_Error
 
         PktLen = 0
@@ -760,17 +718,14 @@ Errore:
     Public Function LogOut(ByRef IpAd As String) As Byte
         Dim dbuff(2) As Byte
         Dim DbuffRx() As Byte = New Byte(512) {}
-        Dim PktLen, rec As Integer
+        Dim PktLen As Integer
         Dim risp As Byte = 0
-        Dim port As Integer
         Dim timeout As Integer = 100
-
-        port = TXPort
 
         dbuff(0) = Asc("O")
         PktLen = 1
 
-        PktLen = SendPacket(dbuff, IpAd, port, PktLen)
+        PktLen = SendPacket(dbuff, IpAd, TXPort, PktLen)
         If PktLen <= 0 Then Return Unknown_Error
 
         PktLen = 0
@@ -786,17 +741,14 @@ Errore:
     Public Function Reboot(ByRef IpAd As String) As Byte
         Dim dbuff(2) As Byte
         Dim DbuffRx() As Byte = New Byte(512) {}
-        Dim PktLen, rec As Integer
+        Dim PktLen As Integer
         Dim risp As Byte = 0
-        Dim port As Integer
         Dim timeout As Integer = 100
-
-        port = TXPort
 
         dbuff(0) = Asc("E")
         PktLen = 1
 
-        PktLen = SendPacket(dbuff, IpAd, port, PktLen)
+        PktLen = SendPacket(dbuff, IpAd, TXPort, PktLen)
         If PktLen <= 0 Then Return Unknown_Error
 
         PktLen = 0

@@ -41,7 +41,6 @@ Public Class frmMain
     Private Sub cmdSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSetup.Click
         'in caso di cambio IP non è detto che l'IP selezionato sia corretto quindi si reinizializza
         'ed in caso di impostazione necessita il login
-        Dim count As Long = 0
         SendLogIn = True
         LogInDevice = False
         LoginErr = False
