@@ -432,7 +432,7 @@ Errore:
                         Exit Do
                     Else
                         For i = 0 To (DLen - 1)
-                            RxBuff(i) = CByte(0)
+                            RxBuff(i) = 0
                         Next
                     End If
                 Else    'mi basta che risponda chi voglia

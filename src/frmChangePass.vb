@@ -56,9 +56,9 @@ Public Class frmChangePass
             txtOldPass.PasswordChar = ""
             txtConfPass.PasswordChar = ""
         Else
-            txtNewPass.PasswordChar = CChar("*")
-            txtOldPass.PasswordChar = CChar("*")
-            txtConfPass.PasswordChar = CChar("*")
+            txtNewPass.PasswordChar = "*"c
+            txtOldPass.PasswordChar = "*"c
+            txtConfPass.PasswordChar = "*"c
         End If
     End Sub
 End Class
